@@ -73,9 +73,9 @@ Public Class menuprincipale
         Dim pos As Integer
 
         path_exe = Application.StartupPath
-        pos = path_exe.LastIndexOf("\")
-        ' Takes the parent of the startup folder, so "C:\App\bin" gives "C:\App". A startup path
-        ' with no backslash gives -1 here and Substring throws.
+        pos = path_exe.LastIndexOf(IO.Path.DirectorySeparatorChar)
+        ' Takes the parent of the startup folder, so "C:\App\bin" gives "C:\App" (and "/app/bin"
+        ' gives "/app" on Mono).
         path = path_exe.Substring(0, pos)
 
         If Not (IO.File.Exists(path & "\database.xml")) Then
