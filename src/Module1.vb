@@ -28,7 +28,7 @@ Public Sub crea_setting()
         ds.Tables("setting").Columns.Add("opacita")
         ds.Tables("setting").Columns.Add("lingua")
         ds.Tables("setting").Columns.Add("sitofilm")
-        w(0) = path & "\images"
+        w(0) = IO.Path.Combine(path, "images")
         w(1) = "-1"
         w(2) = "100"
         w(3) = "ita"
@@ -38,7 +38,7 @@ Public Sub crea_setting()
         bo = ds.Tables("setting").Columns.Contains("pathimg")
         If bo = False Then
             ds.Tables("setting").Columns.Add("pathimg")
-            ds.Tables("setting").Rows(0).Item("pathimg") = path & "\images"
+            ds.Tables("setting").Rows(0).Item("pathimg") = IO.Path.Combine(path, "images")
         End If
         bo = ds.Tables("setting").Columns.Contains("listaimg")
         If bo = False Then

@@ -215,7 +215,7 @@ Partial Class menuprincipale
         Me.fra.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.fra.Name = "fra"
         Me.fra.Size = New System.Drawing.Size(44, 26)
-        Me.fra.ToolTipText = "English"
+        Me.fra.ToolTipText = "Français"
         '
         'g
         '
@@ -224,7 +224,7 @@ Partial Class menuprincipale
         Me.g.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.g.Name = "g"
         Me.g.Size = New System.Drawing.Size(44, 26)
-        Me.g.ToolTipText = "Français"
+        Me.g.ToolTipText = "English"
         '
         'ita
         '

@@ -97,7 +97,7 @@ Public Class menuprincipale
 
         ' An empty pathimg setting falls back to the images folder beside the database.
         If pathimg = "" Then
-            pathimg = path & "\images"
+            pathimg = IO.Path.Combine(path, "images")
         End If
 
         Call carica_lang()
@@ -218,7 +218,7 @@ Public Class menuprincipale
         listaimg = CBool(ds.Tables("setting").Rows(0)("listaimg"))
 
         If pathimg = "" Then
-            pathimg = path & "\images"
+            pathimg = IO.Path.Combine(path, "images")
         End If
     End Sub
 

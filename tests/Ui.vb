@@ -1,0 +1,87 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test's body on one thread of its own: Module1 keeps global state and My.Forms' default
+''' instances belong to a thread. Each body starts from a fresh catalog with the main window loaded.
+''' </summary>
+Module Ui
+    Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly worker As Threading.Thread = StartWorker()
+
+    Private Function StartWorker() As Threading.Thread
+        Dim thread As New Threading.Thread(Sub()
+                                               For Each job As Action In work.GetConsumingEnumerable()
+                                                   job()
+                                               Next
+                                           End Sub)
+        thread.IsBackground = True
+        thread.SetApartmentState(Threading.ApartmentState.STA)
+        thread.Start()
+        Return thread
+    End Function
+
+    ''' <summary>The program's forms, as its own code reaches them.</summary>
+    Public ReadOnly Property Forms As Library_Catalog.My.MyProject.MyForms
+        Get
+            Return Library_Catalog.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>The folder where the program keeps database.xml: the parent of the exe's folder.</summary>
+    Public ReadOnly Property DataFolder As String
+        Get
+            Return Path.GetDirectoryName(Application.StartupPath)
+        End Get
+    End Property
+
+    Public Sub Run(ByVal body As Action)
+        Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
+        Using done As New Threading.ManualResetEventSlim
+            work.Add(Sub()
+                         Try
+                             Fresh()
+                             body()
+                         Catch ex As Exception
+                             failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
+                         Finally
+                             For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                 open.Dispose()
+                             Next
+                         End Try
+                         done.Set()
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>An empty catalog in Italian, then the main window's Load, as at start.</summary>
+    Private Sub Fresh()
+        File.Delete(Path.Combine(DataFolder, "database.xml"))
+        If Directory.Exists(Path.Combine(DataFolder, "images")) Then Directory.Delete(Path.Combine(DataFolder, "images"), True)
+        Module1.ds = New DataSet
+        Module1.lang = New DataSet
+        Forms.menuprincipale.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action while answering each modal window it opens (message boxes, file and folder
+    ''' choosers) with that window's accept button. Returns the captions of those windows.
+    ''' </summary>
+    Public Function Answering(ByVal action As Action) As List(Of String)
+        Dim answered As New List(Of String)
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If open.Modal AndAlso open.AcceptButton IsNot Nothing Then
+                                               answered.Add(open.Text)
+                                               open.AcceptButton.PerformClick()
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return answered
+    End Function
+End Module
