@@ -132,7 +132,7 @@ Public Class serietv
         If txttitolo.Text <> "" Then
             Dim chiave As String
             chiave = txttitolo.Text
-            chiave.Replace(" ", "_")
+            chiave = chiave.Replace(" ", "_")
             browserserie.MdiParent = menuprincipale
             ' The "#Episodi" fragment jumps to that section of the Italian Wikipedia article.
             browserserie.web.Navigate("http://it.wikipedia.org/wiki/" & chiave & "#Episodi")
@@ -165,7 +165,7 @@ Public Class serietv
             If txttitolo.Text <> "" Then
                 Dim chiave As String
                 chiave = txttitolo.Text
-                chiave.Replace(" ", "_")
+                chiave = chiave.Replace(" ", "_")
                 browserserie.MdiParent = menuprincipale
                 browserserie.web.Navigate("http://it.wikipedia.org/wiki/" & chiave & "#Episodi")
                 browserserie.Show()

@@ -35,7 +35,6 @@ Friend Class Engine
 
     Public Sub New(ByVal type As Type)
         MyBase.New(type)
-        values("Load") = True
         values("get_Initialized") = True
         values("get_Document") = Nothing
         For Each name As String In {"Resize", "Activate", "Deactivate", "FocusIn", "FocusOut", "Shutdown"}
@@ -45,6 +44,11 @@ Friend Class Engine
 
     Protected Overrides Function Answer(ByVal met As IMethodCallMessage) As Object
         Select Case met.MethodName
+            Case "Load"
+                ' The control's finalizer would call Shutdown through this proxy while the
+                ' process ends, when remoting calls no longer work.
+                GC.SuppressFinalize(Windows.Forms.Control.FromHandle(CType(met.Args(0), IntPtr)))
+                Return True
             Case "get_Navigation"
                 Return GetTransparentProxy()
             Case "Go"
@@ -109,6 +113,7 @@ Friend Class DomProxy
     End Function
 
     Public Overrides Function Invoke(ByVal msg As IMessage) As IMessage
+        If TypeOf msg Is IConstructionCallMessage Then Return Services.EnterpriseServicesHelper.CreateConstructionReturnMessage(CType(msg, IConstructionCallMessage), CType(GetTransparentProxy(), MarshalByRefObject))
         Dim met As IMethodCallMessage = CType(msg, IMethodCallMessage)
         Try
             Return New ReturnMessage(Answer(met), Nothing, 0, met.LogicalCallContext, met)
