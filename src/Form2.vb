@@ -71,14 +71,14 @@ Public Class Form2
                         vf = True
                     End If
                 Next
-                ' Titles match by the same rule. "?", "#", "*" and "[" typed here act as Like
-                ' pattern characters.
+                ' Titles match by the same rule, and an empty search text lets every title through.
+                ' "?", "#", "*" and "[" typed here act as Like pattern characters.
                 Dim cerca2 As String = Me.txtcerca.Text & " *"
                 Dim cerca3 As String = "* " & Me.txtcerca.Text & "*"
                 Dim cerca4 As String = "* " & Me.txtcerca.Text
                 Dim cerca5 As String = Me.txtcerca.Text
                 Dim mystr2 As String = ds.Tables("Film").Rows(i)("Titolo")
-                vf = vf And (mystr2.ToLower Like cerca2.ToLower Or mystr2.ToLower Like cerca3.ToLower _
+                vf = vf And (cerca5 = "" Or mystr2.ToLower Like cerca2.ToLower Or mystr2.ToLower Like cerca3.ToLower _
                          Or mystr2.ToLower Like cerca4.ToLower Or mystr2.ToLower = cerca5.ToLower)
                 If vf = True Then
                     grd.Rows.Add()

@@ -127,7 +127,7 @@ Public Class Form3
                 cmdpresta.Text = ritornato
 
             Else
-                txtdataprestito.Text = "01/01/1960"
+                txtdataprestito.Value = #1/1/1960#
                 txtnomeprestito.Text = ""
                 txtdataprestito.Enabled = False
                 txtnomeprestito.Enabled = False
@@ -160,7 +160,12 @@ Public Class Form3
         dia.ShowDialog()
 
         If System.IO.File.Exists(dia.FileName) = True And dia.FileName <> "" Then
-            txtimmagine.Text = dia.FileName
+            ' The cover is copied into the images folder and stored as "/" and its file name, the
+            ' form that carica_immagine reads.
+            Dim copia As String = IO.Path.Combine(pathimg, IO.Path.GetFileName(dia.FileName))
+            IO.Directory.CreateDirectory(pathimg)
+            If IO.Path.GetFullPath(dia.FileName) <> IO.Path.GetFullPath(copia) Then IO.File.Copy(dia.FileName, copia, True)
+            txtimmagine.Text = "/" & IO.Path.GetFileName(dia.FileName)
             immagine.Image = carica_immagine(txtimmagine.Text)
 
         End If
@@ -214,7 +219,7 @@ Public Class Form3
         ' pressed.
         If cmdpresta.Text = ritornato Then
 
-            txtdataprestito.Text = "01/01/1960"
+            txtdataprestito.Value = #1/1/1960#
             txtnomeprestito.Text = ""
             txtdataprestito.Enabled = False
             txtnomeprestito.Enabled = False
@@ -224,7 +229,7 @@ Public Class Form3
 
             cmdpresta.Text = presta
         Else
-            txtdataprestito.Text = Format(Now, "dd/MM/yyyy")
+            txtdataprestito.Value = Now.Date
             txtdataprestito.Enabled = True
             txtnomeprestito.Enabled = True
             lbldata.Enabled = True

@@ -109,9 +109,9 @@ End Sub
 Public Sub ordina_film()
     Dim y, x As Integer
     Dim or1(MAX), or2(MAX) As Object
-    ' The bound is a Double that is rounded when converted to Integer: 5 rows give 3.5, which
-    ' rounds to 4, so there are 5 passes.
-    For x = 0 To (ds.Tables("Film").Rows.Count / 2) + 1
+    ' One pass a row: a title saved at the end may have to move up to the first row, one row
+    ' each pass.
+    For x = 0 To ds.Tables("Film").Rows.Count - 1
         ' With fewer than two rows the inner loop does not run.
         For y = 0 To (ds.Tables("Film").Rows.Count - 2)
             or1 = ds.Tables("Film").Rows(y).ItemArray()
@@ -140,7 +140,7 @@ End Function
 Public Sub ordina_serie()
     Dim y, x As Integer
     Dim or1(1), or2(1) As Object
-    For x = 0 To (ds.Tables("serie").Rows.Count / 2) + 1
+    For x = 0 To ds.Tables("serie").Rows.Count - 1
         For y = 0 To (ds.Tables("serie").Rows.Count - 2)
             or1 = ds.Tables("serie").Rows(y).ItemArray()
             or2 = ds.Tables("serie").Rows(y + 1).ItemArray()

@@ -85,3 +85,10 @@ Module Ui
         Return answered
     End Function
 End Module
+
+''' <summary>Raises a control's event the way a user's action does, through its protected On... method.</summary>
+Module Events
+    Public Sub Raise(ByVal target As Control, ByVal onMethod As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+End Module
