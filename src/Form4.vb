@@ -36,9 +36,9 @@ Public Class Form4
                 Dim f As String
                 For i As Integer = 0 To vector.Length - 1
 
-                    ' This is the 1-based position of the last backslash, so Mid keeps the
-                    ' backslash. For example, "C:\img\a.jpg" gives 7, length 6, "\a.jpg".
-                    ricerca = vector(i).LastIndexOf("\") + 1
+                    ' This is the 1-based position of the last separator, so Mid keeps the
+                    ' separator. For example, "/img/a.jpg" gives 5, length 6, "/a.jpg".
+                    ricerca = vector(i).LastIndexOf(IO.Path.DirectorySeparatorChar) + 1
                     ritorno = vector(i).Length - ricerca + 1
                     f = txtcartella.Text & Mid(vector(i), ricerca, ritorno)
                     CopyFile(vector(i), f, 0)

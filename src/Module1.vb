@@ -11,10 +11,20 @@ Public opacita As Integer
 ''' </summary>
 Public MAX As Integer = 11
 Public max1 As Integer = 9
-Declare Function CopyFile Lib "kernel32" Alias "CopyFileA" _
-    (ByVal lpExistingFileName As String, _
+''' <summary>
+''' Copies a file, overwriting the target unless bFailIfExists is nonzero. Returns nonzero on
+''' success and 0 on failure, as kernel32's CopyFile did.
+''' </summary>
+Public Function CopyFile(ByVal lpExistingFileName As String, _
     ByVal lpNewFileName As String, _
     ByVal bFailIfExists As Long) As Long
+    Try
+        IO.File.Copy(lpExistingFileName, lpNewFileName, bFailIfExists = 0)
+        Return 1
+    Catch ex As Exception
+        Return 0
+    End Try
+End Function
 Public sitofilm, presta, ritornato As String
 Public Sub crea_setting()
     Dim w(4) As String
