@@ -19,4 +19,22 @@ Public Class WebTests
                 Assert.Contains("Prima stagione", serie.web.Document.Body.InnerHtml)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub FilmSearchDownloadsTheTitleIntoTheCard()
+        Run(Sub()
+                Answering(Sub() Forms.menuprincipale.mnuschedefilm.PerformClick())
+                Dim card As Form3 = Forms.Form3
+                card.cmdnuovo.PerformClick()
+                card.txttitolo.Text = "amarcord"
+                Raise(card.txttitolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+                Assert.Equal("http://www.cinemadelsilenzio.it/index.php?mod=search&searching=film&search=amarcord&x=0&y=0", Forms.frmweb.web.Url.ToString())
+
+                Dim browser As frmweb = Forms.frmweb
+                browser.cmdscarica.PerformClick()
+                Assert.False(browser.Visible)
+                Assert.Equal("Amarcord", card.txttitolo.Text)
+                Assert.Equal("Amarcord", Module1.ds.Tables("Film").Rows(0)("Titolo"))
+            End Sub)
+    End Sub
 End Class
