@@ -209,9 +209,10 @@ Public Class menuprincipale
             IO.File.Copy(ofd.FileName, path & "\database.xml")
         End If
 
-        ' This reload also runs when the dialog is cancelled, in which case it re-reads the
+        ' Reset drops the tables too, so that the file's own tables are read back. This reload
+        ' also runs when the dialog is cancelled, in which case it re-reads the
         ' existing file.
-        ds.Clear()
+        ds.Reset()
         ds.ReadXml(path & "\database.xml")
         crea_setting()
         pathimg = CStr(ds.Tables("setting").Rows(0)("pathimg"))

@@ -10,7 +10,7 @@ Public Class StartTests
                 Assert.Equal("100", setting("opacita"))
                 Assert.Equal("ita", setting("lingua"))
                 Assert.StartsWith("http://www.cinemadelsilenzio.it/index.php?", setting("sitofilm"))
-                Assert.Equal({"Nuova versione del catalogo", "Le serie TV ora hanno una pagina", "Importa la tua musica dai tag ID3"},
+                Assert.Equal({"Nuova versione del catalogo", "Le serie TV ora hanno una pagina", "Importa la tua musica dai tag ID3", "Scrivi alla redazione"},
                              Forms.menuprincipale.llst.Items.Cast(Of String)())
             End Sub)
     End Sub

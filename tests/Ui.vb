@@ -66,29 +66,50 @@ Module Ui
 
     ''' <summary>
     ''' Runs an action while answering each modal window it opens (message boxes, file and folder
-    ''' choosers) with that window's accept button. Returns the captions of those windows.
+    ''' choosers) with that window's accept button, having typed fileName, when given, into a file
+    ''' chooser's name box. Returns the captions of those windows.
     ''' </summary>
-    Public Function Answering(ByVal action As Action) As List(Of String)
+    Public Function Answering(ByVal action As Action, Optional ByVal fileName As String = Nothing) As List(Of String)
         Dim answered As New List(Of String)
+        Dim last As Form = Nothing
+        Dim waited As Integer = 0
         Using timer As New Timer With {.Interval = 200}
             AddHandler timer.Tick, Sub()
-                                       For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If open.Modal AndAlso open.AcceptButton IsNot Nothing Then
-                                               answered.Add(open.Text)
-                                               open.AcceptButton.PerformClick()
-                                           End If
-                                       Next
+                                       Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing)
+                                       If top Is Nothing Then Return
+                                       If top Is last Then
+                                           ' Still open a second after its click: clicked again.
+                                           waited += 1
+                                           If waited < 5 Then Return
+                                       Else
+                                           answered.Add(top.Text)
+                                       End If
+                                       last = top
+                                       waited = 0
+                                       Dim nameBox As ComboBox = Descendants(top).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                       If fileName IsNot Nothing AndAlso nameBox IsNot Nothing Then nameBox.Text = fileName
+                                       ' Clicked after this Tick returns, so that the timer also
+                                       ' answers a window that the click opens.
+                                       top.BeginInvoke(New Action(AddressOf top.AcceptButton.PerformClick))
                                    End Sub
             timer.Start()
             action()
         End Using
         Return answered
     End Function
+
+    Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
 End Module
 
 ''' <summary>Raises a control's event the way a user's action does, through its protected On... method.</summary>
 Module Events
     Public Sub Raise(ByVal target As Control, ByVal onMethod As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+        Try
+            target.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+        Catch ex As Reflection.TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+        End Try
     End Sub
 End Module
