@@ -84,7 +84,7 @@ Public Class FilmTests
         Run(Sub()
                 Dim card As Form3 = OpenCard()
                 AddFilm(card, "Amarcord", "Commedia")
-                Dim chosen As String = Path.Combine(Path.GetTempPath(), "copertina.png")
+                Dim chosen As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "copertine")).FullName, "copertina.png")
                 Using cover As New Bitmap(100, 150)
                     cover.Save(chosen, Imaging.ImageFormat.Png)
                 End Using
@@ -105,7 +105,7 @@ Public Class FilmTests
         Run(Sub()
                 Dim card As Form3 = OpenCard()
                 AddFilm(card, "Amarcord", "Commedia")
-                Dim video As String = Path.Combine(Path.GetTempPath(), "amarcord.avi")
+                Dim video As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "video")).FullName, "amarcord.avi")
                 File.WriteAllText(video, "")
                 card.dia.FileName = video
                 Answering(Sub() Raise(card.txttrama, "OnDoubleClick", EventArgs.Empty))

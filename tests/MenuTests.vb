@@ -16,10 +16,10 @@ Public Class MenuTests
     <Fact>
     Public Sub RestoreReplacesTheDatabaseAndReloadsCatalogAndSettings()
         Run(Sub()
-                Dim backup As String = Path.Combine(Path.GetTempPath(), "ripristino.xml")
+                Dim backup As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ripristino")).FullName, "ripristino.xml")
                 File.WriteAllText(backup, "<LIBRARY><setting><pathimg>/tmp/copertine</pathimg><listaimg>0</listaimg><opacita>90</opacita><lingua>ita</lingua><sitofilm>http://cerca.example/?q=</sitofilm></setting>" &
                                   "<serie><Titolo>Zelig</Titolo><Descrizione>http:\\</Descrizione></serie></LIBRARY>")
-                Forms.menuprincipale.ofd.InitialDirectory = Path.GetTempPath()
+                Forms.menuprincipale.ofd.InitialDirectory = Path.GetDirectoryName(backup)
                 Answering(Sub() Forms.menuprincipale.mnuripristina.PerformClick(), backup)
                 Dim saved As New DataSet
                 saved.ReadXml(Path.Combine(DataFolder, "database.xml"))

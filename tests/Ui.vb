@@ -77,15 +77,17 @@ Module Ui
             AddHandler timer.Tick, Sub()
                                        Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing)
                                        If top Is Nothing Then Return
-                                       If top Is last Then
-                                           ' Still open a second after its click: clicked again.
-                                           waited += 1
-                                           If waited < 5 Then Return
-                                       Else
+                                       If top IsNot last Then
                                            answered.Add(top.Text)
+                                           last = top
+                                           waited = 0
+                                           Return
                                        End If
-                                       last = top
-                                       waited = 0
+                                       ' Clicked 0.4 s after it opens (Mono's file chooser may
+                                       ' deadlock when closed while it draws thumbnails), then
+                                       ' each second while it stays open.
+                                       waited += 1
+                                       If waited Mod 5 <> 2 Then Return
                                        Dim nameBox As ComboBox = Descendants(top).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                        If fileName IsNot Nothing AndAlso nameBox IsNot Nothing Then nameBox.Text = fileName
                                        ' Clicked after this Tick returns, so that the timer also
