@@ -162,10 +162,11 @@ Public Class Form3
         If System.IO.File.Exists(dia.FileName) = True And dia.FileName <> "" Then
             ' The cover is copied into the images folder and stored as "/" and its file name, the
             ' form that carica_immagine reads.
-            Dim copia As String = IO.Path.Combine(pathimg, IO.Path.GetFileName(dia.FileName))
+            Dim nome As String = IO.Path.GetFileName(dia.FileName)
+            Dim copia As String = IO.Path.Combine(pathimg, nome)
             IO.Directory.CreateDirectory(pathimg)
             If IO.Path.GetFullPath(dia.FileName) <> IO.Path.GetFullPath(copia) Then IO.File.Copy(dia.FileName, copia, True)
-            txtimmagine.Text = "/" & IO.Path.GetFileName(dia.FileName)
+            txtimmagine.Text = "/" & nome
             immagine.Image = carica_immagine(txtimmagine.Text)
 
         End If

@@ -43,8 +43,7 @@ Public Class FilmTests
 
                 card.cmdelimina.PerformClick()
                 Assert.Equal({"Amarcord", "Nuovo Cinema Paradiso"}, card.cmb.Items.Cast(Of String)())
-                Dim saved As New DataSet
-                saved.ReadXml(Path.Combine(DataFolder, "database.xml"))
+                Dim saved As DataSet = Ui.Saved()
                 Assert.Equal({"Amarcord", "Nuovo Cinema Paradiso"}, saved.Tables("Film").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Titolo"))))
 
                 card.cmdelimina.PerformClick()

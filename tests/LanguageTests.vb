@@ -7,8 +7,7 @@ Public Class LanguageTests
                 Assert.Equal("Restituito", Module1.ritornato)
 
                 main.g.PerformClick()
-                Dim saved As New DataSet
-                saved.ReadXml(Path.Combine(DataFolder, "database.xml"))
+                Dim saved As DataSet = Ui.Saved()
                 Assert.Equal("eng", saved.Tables("setting").Rows(0)("lingua"))
                 Assert.Equal("&Films", main.mnufilm.Text)
                 Assert.Equal("New", Forms.Form3.cmdnuovo.Text)

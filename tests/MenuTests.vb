@@ -21,8 +21,7 @@ Public Class MenuTests
                                   "<serie><Titolo>Zelig</Titolo><Descrizione>http:\\</Descrizione></serie></LIBRARY>")
                 Forms.menuprincipale.ofd.InitialDirectory = Path.GetDirectoryName(backup)
                 Answering(Sub() Forms.menuprincipale.mnuripristina.PerformClick(), backup)
-                Dim saved As New DataSet
-                saved.ReadXml(Path.Combine(DataFolder, "database.xml"))
+                Dim saved As DataSet = Ui.Saved()
                 Assert.Equal("Zelig", saved.Tables("serie").Rows(0)("Titolo"))
                 Assert.Equal("Zelig", Module1.ds.Tables("serie").Rows(0)("Titolo"))
                 Assert.Equal("/tmp/copertine", Module1.pathimg)

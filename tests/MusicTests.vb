@@ -41,8 +41,7 @@ Public Class MusicTests
     Public Sub ImportStoresTheTagsOfEachSongOnce()
         Run(Sub()
                 Dim music As musica = ImportSongs()
-                Dim saved As New DataSet
-                saved.ReadXml(Path.Combine(DataFolder, "database.xml"))
+                Dim saved As DataSet = Ui.Saved()
                 Dim songs As DataRow() = saved.Tables("musica").Select("", "titolo")
                 Assert.Equal(2, songs.Length)
                 Assert.Equal({"Azzurro", "", "Paolo Conte", "", ""}, {"titolo", "album", "artista", "genere", "anno"}.Select(Function(c) CStr(songs(0)(c))))

@@ -12,8 +12,7 @@ Public Class SeriesTests
                 serie.urlserie = "http://it.wikipedia.org/wiki/Il_trono_di_spade#Episodi"
                 serie.cmdsalva.PerformClick()
                 Assert.Equal({"Il trono di spade", "Zelig"}, serie.cmb.Items.Cast(Of String)())
-                Dim saved As New DataSet
-                saved.ReadXml(Path.Combine(DataFolder, "database.xml"))
+                Dim saved As DataSet = Ui.Saved()
                 Assert.Equal("http:\\", saved.Tables("serie").Rows(1)("Descrizione"))
 
                 serie.ultimo.PerformClick()

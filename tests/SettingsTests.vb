@@ -5,9 +5,7 @@ Public Class SettingsTests
     End Function
 
     Private Shared Function SavedSetting() As DataRow
-        Dim saved As New DataSet
-        saved.ReadXml(Path.Combine(DataFolder, "database.xml"))
-        Return saved.Tables("setting").Rows(0)
+        Return Saved().Tables("setting").Rows(0)
     End Function
 
     <Fact>

@@ -2,8 +2,7 @@ Public Class StartTests
     <Fact>
     Public Sub LoadCreatesTheDatabaseWithDefaultsAndShowsTheNews()
         Run(Sub()
-                Dim saved As New DataSet
-                saved.ReadXml(Path.Combine(DataFolder, "database.xml"))
+                Dim saved As DataSet = Ui.Saved()
                 Dim setting As DataRow = saved.Tables("setting").Rows(0)
                 Assert.Equal(Path.Combine(DataFolder, "images"), setting("pathimg"))
                 Assert.Equal("-1", setting("listaimg"))

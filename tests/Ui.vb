@@ -34,6 +34,13 @@ Module Ui
         End Get
     End Property
 
+    ''' <summary>database.xml as the program last wrote it.</summary>
+    Public Function Saved() As DataSet
+        Dim database As New DataSet
+        database.ReadXml(Path.Combine(DataFolder, "database.xml"))
+        Return database
+    End Function
+
     Public Sub Run(ByVal body As Action)
         Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Using done As New Threading.ManualResetEventSlim
@@ -58,7 +65,8 @@ Module Ui
     ''' <summary>An empty catalog in Italian, then the main window's Load, as at start.</summary>
     Private Sub Fresh()
         File.Delete(Path.Combine(DataFolder, "database.xml"))
-        If Directory.Exists(Path.Combine(DataFolder, "images")) Then Directory.Delete(Path.Combine(DataFolder, "images"), True)
+        Dim images As String = Path.Combine(DataFolder, "images")
+        If Directory.Exists(images) Then Directory.Delete(images, True)
         Module1.ds = New DataSet
         Module1.lang = New DataSet
         Forms.menuprincipale.Show()
@@ -88,8 +96,10 @@ Module Ui
                                        ' each second while it stays open.
                                        waited += 1
                                        If waited Mod 5 <> 2 Then Return
-                                       Dim nameBox As ComboBox = Descendants(top).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                                       If fileName IsNot Nothing AndAlso nameBox IsNot Nothing Then nameBox.Text = fileName
+                                       If fileName IsNot Nothing Then
+                                           Dim nameBox As ComboBox = Descendants(top).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                           If nameBox IsNot Nothing Then nameBox.Text = fileName
+                                       End If
                                        ' Clicked after this Tick returns, so that the timer also
                                        ' answers a window that the click opens.
                                        top.BeginInvoke(New Action(AddressOf top.AcceptButton.PerformClick))
