@@ -172,6 +172,7 @@ Partial Class Form2
         Me.grd.Location = New System.Drawing.Point(0, 0)
         Me.grd.Name = "grd"
         Me.grd.ReadOnly = True
+        Me.grd.RowTemplate.Height = 24
         Me.grd.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grd.Size = New System.Drawing.Size(581, 318)
         Me.grd.TabIndex = 3

@@ -147,7 +147,7 @@ Public Class FilmTests
                 Raise(list.grd, "OnCellContentClick", New DataGridViewCellEventArgs(1, 2))
                 Assert.Equal("Nuovo Cinema Paradiso", list.txttitolo.Text)
                 Assert.Equal("Descrizione di Nuovo Cinema Paradiso", list.txtdescrizione.Text)
-                Raise(list.grd, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(1, 2))
+                Raise(list.grd, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 2))
                 Assert.True(list.IsDisposed)
                 Assert.Equal("Nuovo Cinema Paradiso", Forms.Form3.txttitolo.Text)
             End Sub)
