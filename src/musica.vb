@@ -175,9 +175,9 @@ Public Class musica
         Dim stringa As String
         If ds.Tables.Contains("musica") Then
             For i As Int32 = 0 To ds.Tables("musica").Rows.Count - 1
-                ' The lowercased field name must equal a column name, for example "Genere" becomes
-                ' "genere".
-                stringa = CType(ds.Tables("musica").Rows(i).Item(tipo.ToLower), String)
+                ' The chosen entry's position in cmbtipo gives the column, in the order of its list
+                ' (carica_lang adds the translated titolo, artista, album, genere; the designer adds Anno).
+                stringa = CType(ds.Tables("musica").Rows(i).Item({"titolo", "artista", "album", "genere", "anno"}(cmbtipo.Items.IndexOf(tipo))), String)
                 stringa = stringa.ToLower
                 cerca = cerca.ToLower
                 If stringa Like cerca Then

@@ -51,9 +51,11 @@ Public Class MusicTests
     End Sub
 
     <Fact>
-    Public Sub SearchByTheChosenFieldWithALikePatternThenDeleteAndPlay()
+    Public Sub SearchByTheChosenFieldInAnyLanguageWithALikePatternThenDeleteAndPlay()
         Run(Sub()
                 Dim music As musica = ImportSongs()
+                Forms.menuprincipale.deu.PerformClick()
+                Assert.Equal("Titel", music.cmbtipo.Items(0))
                 music.cmbtipo.SelectedIndex = 1
                 music.txtcerca.Text = "p?olo"
                 music.cmdcerca.PerformClick()
