@@ -21,20 +21,20 @@ Public Class WebTests
     End Sub
 
     <Fact>
-    Public Sub FilmSearchDownloadsTheTitleIntoTheCard()
+    Public Sub FilmSearchDownloadsTheFoundFilmsTitleIntoTheCard()
         Run(Sub()
                 Answering(Sub() Forms.menuprincipale.mnuschedefilm.PerformClick())
                 Dim card As Form3 = Forms.Form3
                 card.cmdnuovo.PerformClick()
-                card.txttitolo.Text = "amarcord"
+                card.txttitolo.Text = "dolce"
                 Raise(card.txttitolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
-                Assert.Equal("http://www.cinemadelsilenzio.it/index.php?mod=search&searching=film&search=amarcord&x=0&y=0", Forms.frmweb.web.Url.ToString())
+                Assert.Equal("http://www.cinemadelsilenzio.it/index.php?mod=search&searching=film&search=dolce&x=0&y=0", Forms.frmweb.web.Url.ToString())
 
                 Dim browser As frmweb = Forms.frmweb
                 browser.cmdscarica.PerformClick()
                 Assert.False(browser.Visible)
-                Assert.Equal("Amarcord", card.txttitolo.Text)
-                Assert.Equal("Amarcord", Module1.ds.Tables("Film").Rows(0)("Titolo"))
+                Assert.Equal("La dolce vita", card.txttitolo.Text)
+                Assert.Equal("La dolce vita", Module1.ds.Tables("Film").Rows(0)("Titolo"))
             End Sub)
     End Sub
 End Class

@@ -1,6 +1,9 @@
 ' Stand-in web server for the outside servers that the program reads (the news feed and the web
 ' pages), which can't be had here. It listens on 127.0.0.1 only and answers proxy-style GET
 ' requests ("GET http://host/path HTTP/1.1") with the file <root>/<host>/<path>, or a 404.
+' A folder there stands for a site's search: it holds one page per title, named "<title>.html",
+' and the answer is the first page, by name, whose title contains the query's "search" value
+' ("+" for a space), ignoring case, or a page that says nothing was found.
 ' The program reaches it through the http_proxy environment variable.
 ' Usage: WebServer.exe <port> <root folder>
 Module Program
@@ -30,6 +33,11 @@ Module Program
             Dim url As Uri = Nothing
             If request(0) = "GET" AndAlso Uri.TryCreate(request(1), UriKind.Absolute, url) Then
                 Dim file As String = Path.Combine(root, url.Host, Uri.UnescapeDataString(url.AbsolutePath).TrimStart("/"c))
+                If Directory.Exists(file) Then
+                    status = "200 OK"
+                    body = Text.Encoding.UTF8.GetBytes("<html><body><p>Nessun risultato.</p></body></html>")
+                    file = Search(file, url.Query)
+                End If
                 If IO.File.Exists(file) Then
                     status = "200 OK"
                     body = IO.File.ReadAllBytes(file)
@@ -40,4 +48,17 @@ Module Program
             stream.Write(body, 0, body.Length)
         End Using
     End Sub
+
+    Private Function Search(ByVal folder As String, ByVal query As String) As String
+        Dim words As String = ""
+        For Each pair As String In query.TrimStart("?"c).Split("&"c)
+            If pair.StartsWith("search=") Then words = Uri.UnescapeDataString(pair.Substring(7).Replace("+", " "))
+        Next
+        Dim pages() As String = Directory.GetFiles(folder, "*.html")
+        Array.Sort(pages, StringComparer.Ordinal)
+        For Each page As String In pages
+            If Path.GetFileNameWithoutExtension(page).IndexOf(words, StringComparison.OrdinalIgnoreCase) >= 0 Then Return page
+        Next
+        Return folder
+    End Function
 End Module
