@@ -38,7 +38,7 @@ Public Class Form2
             Dim j As Integer = 0
             ' mystr now reads like "Azione;Drammatico;". Each pass takes the text before the first
             ' ";" and drops it along with the separator.
-            Do While mystr.IndexOf(";") > 0
+            Do While mystr.IndexOf(";") > -1
                 pos = mystr.IndexOf(";")
                 app = Mid(mystr, 1, pos)
                 If esiste_elm(app) Then
