@@ -350,6 +350,7 @@ Public Sub carica_lang()
         musica.cmbtipo.Items.Add(carica_lingua("musica", "artista"))
         musica.cmbtipo.Items.Add(carica_lingua("musica", "album"))
         musica.cmbtipo.Items.Add(carica_lingua("musica", "genere"))
+        musica.cmbtipo.SelectedIndex = 0
 
         musica.cmdcerca.Text = carica_lingua("musica", "cerca")
         musica.grd.Columns(0).HeaderText = carica_lingua("musica", "titolo")

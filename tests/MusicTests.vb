@@ -55,7 +55,10 @@ Public Class MusicTests
         Run(Sub()
                 Dim music As musica = ImportSongs()
                 Forms.menuprincipale.deu.PerformClick()
-                Assert.Equal("Titel", music.cmbtipo.Items(0))
+                Assert.Equal("Titel", music.cmbtipo.Text)
+                music.txtcerca.Text = "car"
+                music.cmdcerca.PerformClick()
+                Assert.Equal({"Caruso"}, Titles(music))
                 music.cmbtipo.SelectedIndex = 1
                 music.txtcerca.Text = "p?olo"
                 music.cmdcerca.PerformClick()
