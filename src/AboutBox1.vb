@@ -13,7 +13,7 @@ Public NotInheritable Class AboutBox1
         Me.Text = String.Format(Me.Text & " {0}", ApplicationTitle)
         ' Inizializza tutti i risultati etichetta di testo alle informazioni della versione corrette.
         Me.LabelProductName.Text = My.Application.Info.ProductName
-        Me.LabelVersion.Text &= My.Application.Info.Version.Major.ToString & "."
+        Me.LabelVersion.Text &= " " & My.Application.Info.Version.Major.ToString & "."
         Me.LabelVersion.Text &= My.Application.Info.Version.Minor.ToString & "."
         Me.LabelVersion.Text &= My.Application.Info.Version.Build.ToString
         Me.LabelCopyright.Text = My.Application.Info.Copyright

@@ -72,10 +72,10 @@ Public Class Form2
                     End If
                 Next
                 ' Titles match by the same rule, and an empty search text lets every title through.
-                ' "?", "#", "*" and "[" typed here act as Like pattern characters.
-                Dim cerca2 As String = Me.txtcerca.Text & " *"
-                Dim cerca3 As String = "* " & Me.txtcerca.Text & "*"
-                Dim cerca4 As String = "* " & Me.txtcerca.Text
+                ' "?", "#" and "*" typed here act as Like pattern characters, and "[" is taken as itself.
+                Dim cerca2 As String = Me.txtcerca.Text.Replace("[", "[[]") & " *"
+                Dim cerca3 As String = "* " & Me.txtcerca.Text.Replace("[", "[[]") & "*"
+                Dim cerca4 As String = "* " & Me.txtcerca.Text.Replace("[", "[[]")
                 Dim cerca5 As String = Me.txtcerca.Text
                 Dim mystr2 As String = ds.Tables("Film").Rows(i)("Titolo")
                 vf = vf And (cerca5 = "" Or mystr2.ToLower Like cerca2.ToLower Or mystr2.ToLower Like cerca3.ToLower _
@@ -107,7 +107,7 @@ Public Class Form2
                 txttitolo.Text = ds.Tables("Film").Rows(grd.Rows(0).Cells(0).Value)("titolo")
                 txtdescrizione.Text = ds.Tables("Film").Rows(grd.Rows(0).Cells(0).Value)("descrizione")
             Else
-                immagine.ImageLocation = Nothing
+                immagine.Image = Nothing
                 txttitolo.Text = ""
                 txtdescrizione.Text = ""
             End If

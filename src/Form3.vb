@@ -157,7 +157,7 @@ Public Class Form3
 
     Private Sub immagine_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles immagine.DoubleClick, PictureBox1.DoubleClick
 
-        dia.ShowDialog()
+        If dia.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         If System.IO.File.Exists(dia.FileName) = True And dia.FileName <> "" Then
             ' The cover is copied into the images folder and stored as "/" and its file name, the
@@ -175,7 +175,7 @@ Public Class Form3
     End Sub
 
     Private Sub primo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles primo.Click
-        If ds.Tables.Contains("Film") And ds.Tables("Film").Rows.Count > 0 Then
+        If ds.Tables.Contains("Film") AndAlso ds.Tables("Film").Rows.Count > 0 Then
             id_film = 0
             carica_dati()
 
@@ -183,7 +183,7 @@ Public Class Form3
     End Sub
 
     Private Sub indietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles indietro.Click
-        If ds.Tables.Contains("Film") And ds.Tables("Film").Rows.Count > 0 Then
+        If ds.Tables.Contains("Film") AndAlso ds.Tables("Film").Rows.Count > 0 Then
             If id_film > 0 Then
                 id_film = id_film - 1
                 carica_dati()
@@ -192,7 +192,7 @@ Public Class Form3
     End Sub
 
     Private Sub avanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles avanti.Click
-        If ds.Tables.Contains("Film") And ds.Tables("Film").Rows.Count > 0 Then
+        If ds.Tables.Contains("Film") AndAlso ds.Tables("Film").Rows.Count > 0 Then
             If id_film < ds.Tables("Film").Rows.Count - 1 Then
                 id_film = id_film + 1
                 carica_dati()
@@ -201,7 +201,7 @@ Public Class Form3
     End Sub
 
     Private Sub ultimo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ultimo.Click
-        If ds.Tables.Contains("Film") And ds.Tables("Film").Rows.Count > 0 Then
+        If ds.Tables.Contains("Film") AndAlso ds.Tables("Film").Rows.Count > 0 Then
             id_film = ds.Tables("Film").Rows.Count - 1
             carica_dati()
         End If
@@ -259,9 +259,9 @@ Public Class Form3
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcerca.Click, Button7.Click
         If txttitolo.Text <> "" Then
             Dim temp As String = txttitolo.Text
-            ' Spaces become "+" in the query string, e.g. "La dolce vita" is sent as
-            ' "La+dolce+vita".
-            temp = temp.Replace(" ", "+")
+            ' The title is URL-encoded: spaces become "+", e.g. "La dolce vita" is sent as
+            ' "La+dolce+vita", and "&", "#" and accented letters are escaped.
+            temp = System.Net.WebUtility.UrlEncode(temp)
             frmweb.MdiParent = menuprincipale
             frmweb.web.Navigate(sitofilm & temp)
             frmweb.Show()
@@ -326,7 +326,7 @@ Public Class Form3
             If txttitolo.Text <> "" Then
 
                 Dim temp As String = txttitolo.Text
-                temp = temp.Replace(" ", "+")
+                temp = System.Net.WebUtility.UrlEncode(temp)
                 frmweb.MdiParent = menuprincipale
                 frmweb.web.Navigate("http://www.cinemadelsilenzio.it/index.php?mod=search&searching=film&search=" & temp & "&x=0&y=0")
                 frmweb.Show()

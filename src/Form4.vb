@@ -34,6 +34,7 @@ Public Class Form4
                 Dim ricerca As Integer
                 Dim ritorno As Integer
                 Dim f As String
+                Dim copiati As Boolean = True
                 For i As Integer = 0 To vector.Length - 1
 
                     ' This is the 1-based position of the last separator, so Mid keeps the
@@ -41,12 +42,18 @@ Public Class Form4
                     ricerca = vector(i).LastIndexOf(IO.Path.DirectorySeparatorChar) + 1
                     ritorno = vector(i).Length - ricerca + 1
                     f = txtcartella.Text & Mid(vector(i), ricerca, ritorno)
-                    CopyFile(vector(i), f, 0)
+                    If CopyFile(vector(i), f, 0) = 0 Then copiati = False
                 Next
-                ' Only top-level files are copied and then deleted here.
-                SvuotaDir(pathold)
+                ' Only top-level files are copied, and they are deleted here only when every one
+                ' was copied.
+                If copiati Then SvuotaDir(pathold)
                 If MsgBox("ATTENZIONE: Vuoi eliminare la vecchia cartella?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    IO.Directory.Delete(pathold)
+                    ' A folder that still holds files or subfolders is kept.
+                    Try
+                        IO.Directory.Delete(pathold)
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                    End Try
                 End If
 
             End If

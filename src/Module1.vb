@@ -13,12 +13,14 @@ Public MAX As Integer = 11
 Public max1 As Integer = 9
 ''' <summary>
 ''' Copies a file, overwriting the target unless bFailIfExists is nonzero. Returns nonzero on
-''' success and 0 on failure, as kernel32's CopyFile did.
+''' success and 0 on failure, as kernel32's CopyFile did, which also fails, leaving the file as it
+''' is, when both names are the same file.
 ''' </summary>
 Public Function CopyFile(ByVal lpExistingFileName As String, _
     ByVal lpNewFileName As String, _
     ByVal bFailIfExists As Long) As Long
     Try
+        If IO.Path.GetFullPath(lpExistingFileName) = IO.Path.GetFullPath(lpNewFileName) Then Return 0
         IO.File.Copy(lpExistingFileName, lpNewFileName, bFailIfExists = 0)
         Return 1
     Catch ex As Exception
@@ -248,6 +250,10 @@ Public Function carica_immagine(ByVal txtimmagine As String) As Image
         ' px cover. It is squeezed into the rows between w and y*0.96.
         g.DrawImage(i, o2, New Rectangle(0, 0, i.Width, i.Height / 5), GraphicsUnit.Pixel, iat)
         g.Dispose()
+        img1.Image.Dispose()
+        img2.Image.Dispose()
+        img1.Dispose()
+        img2.Dispose()
         Return pa
     Else
         Dim pa2 As New Bitmap(1, 1)

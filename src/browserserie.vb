@@ -25,9 +25,10 @@ Public Class browserserie
         ' Adding the tag's 23 characters to a 0-based index gives a 1-based Mid start on its
         ' closing ">".
         inizio = html.IndexOf("<H1 class=firstHeading>") + 23
+        ' A page without this heading, or without its end, has no title to take.
+        If inizio = 22 OrElse html.IndexOf("</H1>", inizio) = -1 Then Return
 
-
-        max = html.IndexOf("</H1>") + 1
+        max = html.IndexOf("</H1>", inizio) + 1
 
 
         tit = Mid(html, inizio, max - inizio)

@@ -13,7 +13,8 @@ Public Class frmweb
         Dim html As String = web.Document.Body.InnerHtml
         ' The film's title is the text of the page's first-heading tag, as in browserserie.
         Dim inizio As Integer = html.IndexOf("<H1 class=firstHeading>") + 23
-        Form3.txttitolo.Text = html.Substring(inizio, html.IndexOf("</H1>") - inizio).Trim
+        If inizio = 22 OrElse html.IndexOf("</H1>", inizio) = -1 Then Return
+        Form3.txttitolo.Text = html.Substring(inizio, html.IndexOf("</H1>", inizio) - inizio).Trim
         Form3.salva_film()
         Me.Close()
     End Sub

@@ -188,10 +188,9 @@ Public Class menuprincipale
         sfd.OverwritePrompt = True
 
         If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' File.Copy without the overwrite flag throws when the target exists. The user has
-            ' already confirmed the overwrite in the dialog.
-            If IO.File.Exists(sfd.FileName) Then IO.File.Delete(sfd.FileName)
-            IO.File.Copy(path & "\database.xml", sfd.FileName)
+            ' The user has already confirmed the overwrite in the dialog. CopyFile leaves the target
+            ' as it is when the copy fails or the target is the database itself.
+            CopyFile(path & "\database.xml", sfd.FileName, 0)
         End If
 
 
@@ -203,10 +202,9 @@ Public Class menuprincipale
 
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            ' Removes the current database first, for the same File.Copy reason.
-            If IO.File.Exists(path & "\database.xml") Then IO.File.Delete(path & "\database.xml")
-
-            IO.File.Copy(ofd.FileName, path & "\database.xml")
+            ' The current database is replaced only by a copy that succeeds, so choosing the
+            ' database itself, or a file that can't be read, leaves it as it is.
+            CopyFile(ofd.FileName, path & "\database.xml", 0)
         End If
 
         ' Reset drops the tables too, so that the file's own tables are read back. This reload
@@ -217,10 +215,14 @@ Public Class menuprincipale
         crea_setting()
         pathimg = CStr(ds.Tables("setting").Rows(0)("pathimg"))
         listaimg = CBool(ds.Tables("setting").Rows(0)("listaimg"))
+        opacita = CInt(ds.Tables("setting").Rows(0)("opacita"))
+        lingua = CStr(ds.Tables("setting").Rows(0)("lingua"))
+        sitofilm = CStr(ds.Tables("setting").Rows(0)("sitofilm"))
 
         If pathimg = "" Then
             pathimg = IO.Path.Combine(path, "images")
         End If
+        Call carica_lang()
     End Sub
 
     Private Sub InformazioniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuinformazioni.Click
@@ -271,19 +273,22 @@ Public Class menuprincipale
     Sub carica_news()
         news.Clear()
         llst.Items.Clear()
-        ' Reads the feed over the network. A read error is not caught here, so it also reaches
-        ' Load.
-        news.ReadXml("http://evvetia.example/php5/news.rss")
-        ' ReDim takes an upper bound, so this allocates Count + 1 slots and leaves the last one
-        ' unused.
-        ReDim link(news.Tables("item").Rows.Count)
+        ' Reads the feed over the network. When the feed can't be read, or has no items, the list
+        ' stays empty.
+        Try
+            news.ReadXml("http://evvetia.example/php5/news.rss")
+            ' ReDim takes an upper bound, so this allocates Count + 1 slots and leaves the last one
+            ' unused.
+            ReDim link(news.Tables("item").Rows.Count)
 
-        For i As Integer = 0 To news.Tables("item").Rows.Count - 1
-            ' Inserting at i keeps each list index equal to its index in link, which the
-            ' double-click handler relies on.
-            llst.Items.Insert(i, news.Tables("item").Rows(i).Item("title"))
-            link(i) = CStr(news.Tables("item").Rows(i).Item("link"))
-        Next
+            For i As Integer = 0 To news.Tables("item").Rows.Count - 1
+                ' Inserting at i keeps each list index equal to its index in link, which the
+                ' double-click handler relies on.
+                llst.Items.Insert(i, news.Tables("item").Rows(i).Item("title"))
+                link(i) = CStr(news.Tables("item").Rows(i).Item("link"))
+            Next
+        Catch ex As Exception
+        End Try
 
     End Sub
 

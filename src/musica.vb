@@ -24,7 +24,7 @@ Public Class musica
             ' Mid is 1-based, so this takes the last three characters. For example,
             ' "C:\a\song.mp3" has length 13, so Mid(s, 11, 3) gives "mp3".
             estensione = Mid(files(n), files(n).Length - 2, 3)
-            If estensione = "mp3" Then
+            If estensione.ToLower = "mp3" Then
                 ' Cover is never set during import, so clearing here leaves it empty on every
                 ' imported row.
                 Call clear_musica()
@@ -167,9 +167,9 @@ Public Class musica
         Call carica_cerca(tipo)
     End Sub
     Public Sub carica_cerca(ByVal tipo As String)
-        ' The text becomes a Like pattern, so ?, # and [ typed by the user act as wildcards. For
-        ' example, "ros" becomes "*ros*", which matches "Rosa" after lowercasing.
-        Dim cerca As String = "*" + txtcerca.Text + "*"
+        ' The text becomes a Like pattern, so ? and # typed by the user act as wildcards, and [ is
+        ' taken as itself. For example, "ros" becomes "*ros*", which matches "Rosa" after lowercasing.
+        Dim cerca As String = "*" + txtcerca.Text.Replace("[", "[[]") + "*"
         Dim pic As New PictureBox
         Dim k As Int32 = 0
         Dim stringa As String

@@ -78,14 +78,14 @@ Public Class serietv
     End Sub
 
     Private Sub primo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles primo.Click
-        If ds.Tables.Contains("serie") And ds.Tables("serie").Rows.Count > 0 Then
+        If ds.Tables.Contains("serie") AndAlso ds.Tables("serie").Rows.Count > 0 Then
             id_serie = 0
             carica_serie()
         End If
     End Sub
 
     Private Sub indietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles indietro.Click
-        If ds.Tables.Contains("serie") And ds.Tables("serie").Rows.Count > 0 Then
+        If ds.Tables.Contains("serie") AndAlso ds.Tables("serie").Rows.Count > 0 Then
             If id_serie > 0 Then
                 id_serie = id_serie - 1
                 carica_serie()
@@ -94,7 +94,7 @@ Public Class serietv
     End Sub
 
     Private Sub avanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles avanti.Click
-        If ds.Tables.Contains("serie") And ds.Tables("serie").Rows.Count > 0 Then
+        If ds.Tables.Contains("serie") AndAlso ds.Tables("serie").Rows.Count > 0 Then
             ' Navigation stops at the last row and does not wrap around.
             If id_serie < ds.Tables("serie").Rows.Count - 1 Then
                 id_serie = id_serie + 1
@@ -104,7 +104,7 @@ Public Class serietv
     End Sub
 
     Private Sub ultimo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ultimo.Click
-        If ds.Tables.Contains("serie") And ds.Tables("serie").Rows.Count > 0 Then
+        If ds.Tables.Contains("serie") AndAlso ds.Tables("serie").Rows.Count > 0 Then
             id_serie = ds.Tables("serie").Rows.Count - 1
             carica_serie()
         End If

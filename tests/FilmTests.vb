@@ -50,6 +50,9 @@ Public Class FilmTests
                 card.cmdelimina.PerformClick()
                 Assert.False(Module1.ds.Tables.Contains("Film"))
                 Assert.False(card.cmdsalva.Enabled)
+                For Each button As Button In {card.primo, card.indietro, card.avanti, card.ultimo}
+                    button.PerformClick()
+                Next
             End Sub)
     End Sub
 
@@ -109,6 +112,8 @@ Public Class FilmTests
                 card.dia.FileName = video
                 Answering(Sub() Raise(card.txttrama, "OnDoubleClick", EventArgs.Empty))
                 Assert.Equal(video, card.txttrama.Text)
+                Answering(Sub() Raise(card.immagine, "OnDoubleClick", EventArgs.Empty), cancel:=True)
+                Assert.Equal("", card.txtimmagine.Text)
                 card.cmdsalva.PerformClick()
                 Assert.True(card.cmdapri.Enabled)
                 card.cmdapri.PerformClick()

@@ -24,7 +24,7 @@ Public Class MusicTests
         Directory.CreateDirectory(folder)
         WriteMp3(Path.Combine(folder, "1.mp3"), "Caruso", "Lucio Dalla", "Dallamericaruso", "Pop", 1986)
         WriteMp3(Path.Combine(folder, "2.mp3"), "Caruso", "Lucio Dalla", "Dallamericaruso", "Pop", 1986)
-        WriteMp3(Path.Combine(folder, "3.mp3"), "Azzurro", "Paolo Conte", Nothing, Nothing, 0)
+        WriteMp3(Path.Combine(folder, "3.MP3"), "Azzurro", "Paolo Conte", Nothing, Nothing, 0)
         File.WriteAllText(Path.Combine(folder, "note.txt"), "")
         Forms.menuprincipale.mnuschedamusiche.PerformClick()
         Dim music As musica = Forms.musica

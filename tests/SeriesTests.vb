@@ -4,6 +4,9 @@ Public Class SeriesTests
         Run(Sub()
                 Assert.Single(Answering(Sub() Forms.menuprincipale.mnuserietv.PerformClick()))
                 Dim serie As serietv = Forms.serietv
+                For Each button As Button In {serie.primo, serie.indietro, serie.avanti, serie.ultimo}
+                    button.PerformClick()
+                Next
                 serie.cmdnuovo.PerformClick()
                 serie.txttitolo.Text = "Zelig"
                 serie.cmdsalva.PerformClick()

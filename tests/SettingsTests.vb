@@ -29,6 +29,14 @@ Public Class SettingsTests
                 Assert.Equal(nuova, Module1.pathimg)
                 Assert.Equal(nuova, SavedSetting()("pathimg"))
                 Assert.False(settings.cmdcambia.Enabled)
+
+                ' The same folder again: no image can be copied onto itself, so none is deleted,
+                ' nor is the folder.
+                settings.Close()
+                settings = OpenSettings()
+                settings.dir.SelectedPath = nuova
+                Assert.Equal(4, Answering(Sub() settings.cmdcambia.PerformClick()).Count)
+                Assert.Equal("b", File.ReadAllText(Path.Combine(nuova, "b.jpg")))
             End Sub)
     End Sub
 

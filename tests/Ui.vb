@@ -74,10 +74,10 @@ Module Ui
 
     ''' <summary>
     ''' Runs an action while answering each modal window it opens (message boxes, file and folder
-    ''' choosers) with that window's accept button, having typed fileName, when given, into a file
-    ''' chooser's name box. Returns the captions of those windows.
+    ''' choosers) with that window's accept button, or its cancel button when cancel is set, having
+    ''' typed fileName, when given, into a file chooser's name box. Returns the captions of those windows.
     ''' </summary>
-    Public Function Answering(ByVal action As Action, Optional ByVal fileName As String = Nothing) As List(Of String)
+    Public Function Answering(ByVal action As Action, Optional ByVal fileName As String = Nothing, Optional ByVal cancel As Boolean = False) As List(Of String)
         Dim answered As New List(Of String)
         Dim last As Form = Nothing
         Dim waited As Integer = 0
@@ -102,7 +102,7 @@ Module Ui
                                        End If
                                        ' Clicked after this Tick returns, so that the timer also
                                        ' answers a window that the click opens.
-                                       top.BeginInvoke(New Action(AddressOf top.AcceptButton.PerformClick))
+                                       top.BeginInvoke(New Action(AddressOf If(cancel, top.CancelButton, top.AcceptButton).PerformClick))
                                    End Sub
             timer.Start()
             action()

@@ -7,6 +7,11 @@ Public Class WebTests
                 Dim serie As serietv = Forms.serietv
                 serie.cmdnuovo.PerformClick()
                 Assert.False(serie.web.Visible)
+                serie.txttitolo.Text = "Zelig"
+                serie.cmdcerca.PerformClick()
+                Forms.browserserie.cmdscarica.PerformClick()
+                Assert.True(Forms.browserserie.Visible)
+                Assert.Equal("", Module1.ds.Tables("serie").Rows(0)("Titolo"))
                 serie.txttitolo.Text = "Il trono di spade"
                 serie.cmdcerca.PerformClick()
                 Assert.Equal("http://it.wikipedia.org/wiki/Il_trono_di_spade#Episodi", Forms.browserserie.web.Url.ToString())
@@ -26,11 +31,17 @@ Public Class WebTests
                 Answering(Sub() Forms.menuprincipale.mnuschedefilm.PerformClick())
                 Dim card As Form3 = Forms.Form3
                 card.cmdnuovo.PerformClick()
+                Dim browser As frmweb = Forms.frmweb
+                card.txttitolo.Text = "Zelig"
+                Raise(card.txttitolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+                browser.cmdscarica.PerformClick()
+                Assert.True(browser.Visible)
+                Assert.Equal("", Module1.ds.Tables("Film").Rows(0)("Titolo"))
+
                 card.txttitolo.Text = "dolce"
                 Raise(card.txttitolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
                 Assert.Equal("http://www.cinemadelsilenzio.it/index.php?mod=search&searching=film&search=dolce&x=0&y=0", Forms.frmweb.web.Url.ToString())
 
-                Dim browser As frmweb = Forms.frmweb
                 browser.cmdscarica.PerformClick()
                 Assert.False(browser.Visible)
                 Assert.Equal("La dolce vita", card.txttitolo.Text)
