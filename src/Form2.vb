@@ -136,7 +136,7 @@ Public Class Form2
     Private Sub txtcerca_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcerca.TextChanged
         carica_griglia()
     End Sub
-    Private Sub grd_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellDoubleClick
+    Private Sub grd_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellDoubleClick
         If e.RowIndex > -1 Then
             ' id_film gets the DataTable row index of the film.
             id_film = grd.Rows(e.RowIndex).Cells(0).Value

@@ -15,7 +15,7 @@ Public Class Form3
 
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdnuovo.Click
+    Private Sub cmdnuovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdnuovo.Click
         Dim scam(MAX) As String
 
 
@@ -53,7 +53,7 @@ Public Class Form3
         carica_dati()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdelimina.Click
+    Private Sub cmdelimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdelimina.Click
 
         ' Rows are addressed by position, so after the delete and re-sort the current film goes
         ' back to the first row.
@@ -80,7 +80,7 @@ Public Class Form3
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsalva.Click
+    Private Sub cmdsalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsalva.Click
         salva_film()
     End Sub
 
@@ -113,7 +113,7 @@ Public Class Form3
             txtattori.Text = ds.Tables("Film").Rows(id_film).Item("Attori")
             txtregista.Text = ds.Tables("Film").Rows(id_film).Item("Regista")
 
-            ' A loan date of 01/01/1960 marks a film that is not on loan; Presta_Click and the
+            ' A loan date of 01/01/1960 marks a film that is not on loan; cmdpresta_Click and the
             ' Else branch write the same value back.
             If ds.Tables("Film").Rows(id_film).Item("DataPrestito") > "01/01/1960" Then
                 txtdataprestito.Value = ds.Tables("Film").Rows(id_film).Item("DataPrestito")
@@ -122,7 +122,7 @@ Public Class Form3
                 txtnomeprestito.Enabled = True
                 lbldata.Enabled = True
                 lblachi.Enabled = True
-                ' The button caption doubles as the loan state that Presta_Click reads, so
+                ' The button caption doubles as the loan state that cmdpresta_Click reads, so
                 ' ritornato and presta must differ.
                 cmdpresta.Text = ritornato
 
@@ -215,7 +215,7 @@ Public Class Form3
         carica_dati()
     End Sub
 
-    Private Sub Presta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdpresta.Click
+    Private Sub cmdpresta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdpresta.Click
         ' The loan state is read from the caption. Nothing is written to the table until Salva is
         ' pressed.
         If cmdpresta.Text = ritornato Then
@@ -256,7 +256,7 @@ Public Class Form3
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcerca.Click, Button7.Click
+    Private Sub cmdcerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcerca.Click, Button7.Click
         If txttitolo.Text <> "" Then
             Dim temp As String = txttitolo.Text
             ' The title is URL-encoded: spaces become "+", e.g. "La dolce vita" is sent as
@@ -305,11 +305,11 @@ Public Class Form3
 
     End Sub
 
-    Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gb1.Enter, GroupBox4.Enter
+    Private Sub gb1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gb1.Enter, GroupBox4.Enter
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdapri.Click, Button6.Click
+    Private Sub cmdapri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdapri.Click, Button6.Click
         video.openPlayer(txttrama.Text)
     End Sub
 

@@ -1,6 +1,6 @@
 Public Class Form4
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdannulla.Click
+    Private Sub cmdannulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdannulla.Click
         Me.Close()
     End Sub
 
@@ -11,7 +11,7 @@ Public Class Form4
         lblopacità1.Text = CStr(opacita) + "%"
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsalva.Click
+    Private Sub cmdsalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsalva.Click
         pathimg = txtcartella.Text
         opacita = opa.Value
         sitofilm = txturl.Text
@@ -23,7 +23,7 @@ Public Class Form4
         Me.Close()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcambia.Click
+    Private Sub cmdcambia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcambia.Click
         Dim pathold As String = txtcartella.Text
         dir.ShowNewFolderButton = True
         dir.ShowDialog()
@@ -76,7 +76,7 @@ Public Class Form4
         Next NextFile
     End Sub
 
-    Private Sub ProgressBar1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opa.Click
+    Private Sub opa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opa.Click
         Dim valore As Integer
         ' Mouse X in screen pixels, minus the offsets of the bar, this form, menuprincipale and
         ' the group box, gives the click position along the bar. For example, x = 182 on a

@@ -11,7 +11,7 @@ Public Class browserserie
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdscarica.Click
+    Private Sub cmdscarica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdscarica.Click
         Dim max As Integer
         Dim inizio As Integer
 

@@ -68,7 +68,7 @@ Public Class menuprincipale
         gp2.Visible = True
     End Sub
 
-    Private Sub MDIParent1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub menuprincipale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim path_exe As String
         Dim pos As Integer
 
@@ -125,12 +125,12 @@ Public Class menuprincipale
     ''' <summary>
     ''' End stops the process at once, without the closing events that Me.Close raises.
     ''' </summary>
-    Private Sub ESCIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuesci.Click
+    Private Sub mnuesci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuesci.Click
         End
     End Sub
 
 
-    Private Sub FilmToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuschedefilm.Click
+    Private Sub mnuschedefilm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuschedefilm.Click
 
         Form3.MdiParent = Me
         ' id_film is set before Show: -1 when there is no Film table or it has no rows, 0
@@ -148,7 +148,7 @@ Public Class menuprincipale
         Form3.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub ListaFilmToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnulistafilm.Click
+    Private Sub mnulistafilm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnulistafilm.Click
 
         Form2.MdiParent = Me
         Form3.MdiParent = Me
@@ -176,7 +176,7 @@ Public Class menuprincipale
         Form4.Show()
     End Sub
 
-    Private Sub EseguiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuesegui.Click
+    Private Sub mnuesegui_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuesegui.Click
 
         Dim data As String
 
@@ -196,7 +196,7 @@ Public Class menuprincipale
 
     End Sub
 
-    Private Sub RipristinaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuripristina.Click
+    Private Sub mnuripristina_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuripristina.Click
         ofd.Filter = "DATABASE Library Catalog|*.xml"
         ofd.FileName = ""
 
@@ -225,21 +225,21 @@ Public Class menuprincipale
         Call carica_lang()
     End Sub
 
-    Private Sub InformazioniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuinformazioni.Click
+    Private Sub mnuinformazioni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuinformazioni.Click
         AboutBox1.MdiParent = Me
         AboutBox1.Show()
     End Sub
 
 
 
-    Private Sub ImportaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuschedamusiche.Click
+    Private Sub mnuschedamusiche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuschedamusiche.Click
         musica.MdiParent = Me
         musica.Show()
         musica.WindowState = FormWindowState.Maximized
     End Sub
 
 
-    Private Sub SerieTVToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuserietv.Click
+    Private Sub mnuserietv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuserietv.Click
 
         serietv.MdiParent = Me
 
@@ -258,7 +258,7 @@ Public Class menuprincipale
         serietv.WindowState = FormWindowState.Maximized
 
     End Sub
-    Private Sub ContattaciToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnucontattaci.Click
+    Private Sub mnucontattaci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnucontattaci.Click
         Process.Start("http://evvetia.example/php5/index.php?option=sendmail.php")
     End Sub
 
@@ -292,7 +292,7 @@ Public Class menuprincipale
 
     End Sub
 
-    Private Sub agg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdagg.Click
+    Private Sub cmdagg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdagg.Click
         Call carica_news()
     End Sub
 

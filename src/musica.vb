@@ -5,7 +5,7 @@ Public Class musica
     Dim brano As audio
     Private objMP3 As New HundredMilesSoftware.UltraID3Lib.UltraID3
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdimporta.Click
+    Private Sub cmdimporta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdimporta.Click
         ' The table is created and saved before the dialog, so it exists even if the user cancels.
         If Not (ds.Tables.Contains("musica")) Then
             Call crea_musica()
@@ -137,7 +137,7 @@ Public Class musica
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcancella.Click
+    Private Sub cmdcancella_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcancella.Click
         If grd.SelectedRows.Count > 0 Then
             Dim id() As Integer
             ReDim id(grd.SelectedRows.Count)
@@ -160,7 +160,7 @@ Public Class musica
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcerca.Click
+    Private Sub cmdcerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcerca.Click
         Dim tipo As String
         tipo = cmbtipo.Text
         grd.Rows.Clear()

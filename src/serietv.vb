@@ -8,7 +8,7 @@ Public Class serietv
         carica_serie()
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdnuovo.Click
+    Private Sub cmdnuovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdnuovo.Click
         Dim valore(1) As String
         cmdsalva.Enabled = True
         If ds.Tables.Contains("serie") = False Then
@@ -23,7 +23,7 @@ Public Class serietv
         carica_serie()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdelimina.Click
+    Private Sub cmdelimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdelimina.Click
         ds.Tables("serie").Rows(id_serie).Delete()
         ordina_serie()
         ds.WriteXml(path & "\database.xml")
@@ -45,7 +45,7 @@ Public Class serietv
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsalva.Click
+    Private Sub cmdsalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsalva.Click
         salva_serie()
     End Sub
     Sub carica_serie()
@@ -128,7 +128,7 @@ Public Class serietv
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcerca.Click
+    Private Sub cmdcerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcerca.Click
         If txttitolo.Text <> "" Then
             Dim chiave As String
             chiave = txttitolo.Text
