@@ -49,7 +49,7 @@ Partial Class menuprincipale
         Me.mnucontattaci = New System.Windows.Forms.ToolStripMenuItem()
         Me.deu = New System.Windows.Forms.ToolStripMenuItem()
         Me.fra = New System.Windows.Forms.ToolStripMenuItem()
-        Me.g = New System.Windows.Forms.ToolStripMenuItem()
+        Me.eng = New System.Windows.Forms.ToolStripMenuItem()
         Me.ita = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
@@ -72,7 +72,7 @@ Partial Class menuprincipale
         '
         'MenuStrip
         '
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnumenu, Me.mnufilm, Me.mnugiochi, Me.mnumusica, Me.ToolStripMenuItem1, Me.deu, Me.fra, Me.g, Me.ita})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnumenu, Me.mnufilm, Me.mnugiochi, Me.mnumusica, Me.ToolStripMenuItem1, Me.deu, Me.fra, Me.eng, Me.ita})
         Me.MenuStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.Name = "MenuStrip"
@@ -217,14 +217,14 @@ Partial Class menuprincipale
         Me.fra.Size = New System.Drawing.Size(44, 26)
         Me.fra.ToolTipText = "Français"
         '
-        'g
+        'eng
         '
-        Me.g.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.g.Image = My.Resources.Resources.inglese
-        Me.g.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.g.Name = "g"
-        Me.g.Size = New System.Drawing.Size(44, 26)
-        Me.g.ToolTipText = "English"
+        Me.eng.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.eng.Image = My.Resources.Resources.inglese
+        Me.eng.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.eng.Name = "eng"
+        Me.eng.Size = New System.Drawing.Size(44, 26)
+        Me.eng.ToolTipText = "English"
         '
         'ita
         '
@@ -401,7 +401,7 @@ Partial Class menuprincipale
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents ita As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fra As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents g As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents eng As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents deu As System.Windows.Forms.ToolStripMenuItem
 
 End Class

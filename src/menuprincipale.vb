@@ -318,7 +318,7 @@ Public Class menuprincipale
         Call carica_lang()
     End Sub
 
-    Private Sub g_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles g.Click
+    Private Sub eng_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eng.Click
         ds.Tables("setting").Rows(0)("lingua") = "eng"
         lingua = CStr(ds.Tables("setting").Rows(0)("lingua"))
         ds.WriteXml(path & "\database.xml")

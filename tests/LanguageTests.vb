@@ -6,7 +6,7 @@ Public Class LanguageTests
                 Assert.Equal("Presta", Module1.presta)
                 Assert.Equal("Restituito", Module1.ritornato)
 
-                main.g.PerformClick()
+                main.eng.PerformClick()
                 Dim saved As DataSet = Ui.Saved()
                 Assert.Equal("eng", saved.Tables("setting").Rows(0)("lingua"))
                 Assert.Equal("&Films", main.mnufilm.Text)
