@@ -322,7 +322,7 @@ Public Class Form3
     Private Sub txttitolo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttitolo.KeyPress
 
         ' Enter in the title box runs the web search at once.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             If txttitolo.Text <> "" Then
 
                 Dim temp As String = txttitolo.Text

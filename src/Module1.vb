@@ -174,7 +174,7 @@ Public Function cerca_serie(ByVal cerca As String)
 End Function
 
 Public Function carica_immagine(ByVal txtimmagine As String) As Image
-    Dim txtimg, im As String
+    Dim txtimg As String
     Dim img1, img2 As PictureBox
     Dim y, x, z As Integer
     Dim pa As Bitmap
@@ -198,9 +198,8 @@ Public Function carica_immagine(ByVal txtimmagine As String) As Image
     If Not txtimg = "" Then
         img1 = New PictureBox
         img2 = New PictureBox
-        im = txtimg
-        img1.Load(im)
-        img2.Load(im)
+        img1.Load(txtimg)
+        img2.Load(txtimg)
         ' Rotate180FlipX gives a vertical mirror. The file is loaded into a second PictureBox so
         ' that flipping it leaves img1's copy upright.
         img2.Image.RotateFlip(RotateFlipType.Rotate180FlipX)
@@ -220,8 +219,7 @@ Public Function carica_immagine(ByVal txtimmagine As String) As Image
         len(1) = New Drawing.Point(i.Width + z, 0)
         len(2) = New Drawing.Point(z, i.Height)
 
-        Dim o As Drawing.Point() = len
-        g.DrawImage(i, o)
+        g.DrawImage(i, len)
         w = i.Height
         ' The reflection starts 5 px below the cover; with a 150 px cover that is y = 155.
         w = w + 5
@@ -245,10 +243,9 @@ Public Function carica_immagine(ByVal txtimmagine As String) As Image
         ' that 173.
         len2(2) = New Point(z + x / 7, y * 0.96)
 
-        Dim o2 As Drawing.Point() = len2
         ' Only the top fifth of the flipped image is drawn, which is the bottom 30 rows of a 150
         ' px cover. It is squeezed into the rows between w and y*0.96.
-        g.DrawImage(i, o2, New Rectangle(0, 0, i.Width, i.Height / 5), GraphicsUnit.Pixel, iat)
+        g.DrawImage(i, len2, New Rectangle(0, 0, i.Width, i.Height / 5), GraphicsUnit.Pixel, iat)
         g.Dispose()
         img1.Image.Dispose()
         img2.Image.Dispose()
@@ -256,16 +253,13 @@ Public Function carica_immagine(ByVal txtimmagine As String) As Image
         img2.Dispose()
         Return pa
     Else
-        Dim pa2 As New Bitmap(1, 1)
-        Return pa2
+        Return New Bitmap(1, 1)
     End If
 End Function
 Public lang As New DataSet
 Public Function carica_lingua(ByVal tabella As String, ByVal campo As String) As String
-    Dim n As String
     ' Only row 0 of the named table is read. A missing table or column throws.
-    n = lang.Tables(tabella).Rows(0).Item(campo)
-    Return n
+    Return lang.Tables(tabella).Rows(0).Item(campo)
 End Function
 Public Sub carica_lang()
     ' If the language file is missing, nothing is changed and every window keeps its current text.

@@ -17,10 +17,7 @@ Public Class browserserie
 
         Dim tit, html As String
 
-        Dim e1 As HtmlElement
-        e1 = web.Document.Body
-
-        html = e1.InnerHtml
+        html = web.Document.Body.InnerHtml
 
         ' Adding the tag's 23 characters to a 0-based index gives a 1-based Mid start on its
         ' closing ">".

@@ -16,7 +16,7 @@ Public Class musica
         End If
         Dim cartella As String
         cartella = dir.SelectedPath()
-        Dim files() As String, s As String, campo(6) As String
+        Dim files() As String, campo(6) As String
         files = IO.Directory.GetFiles(cartella)
         Dim i As Int32 = 0
         Dim estensione As String
@@ -71,9 +71,8 @@ Public Class musica
 
     Private Sub Read_File_Tag(ByVal nomefile As String)
 
-        Dim filePath As String = nomefile
         Try
-            objMP3.Read(filePath)
+            objMP3.Read(nomefile)
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
@@ -116,7 +115,7 @@ Public Class musica
                 ' Clearing the image keeps the reused PictureBox from carrying the previous cover
                 ' into this row.
                 If ds.Tables("musica").Rows(i)("cover") <> "" Then
-                    pic.Load(CType(ds.Tables("musica").Rows(i)("cover"), String))
+                    pic.Load(ds.Tables("musica").Rows(i)("cover"))
                 Else
                     pic.Image = Nothing
                 End If
@@ -177,7 +176,7 @@ Public Class musica
             For i As Int32 = 0 To ds.Tables("musica").Rows.Count - 1
                 ' The chosen entry's position in cmbtipo gives the column, in the order of its list
                 ' (carica_lang adds the translated titolo, artista, album, genere; the designer adds Anno).
-                stringa = CType(ds.Tables("musica").Rows(i).Item({"titolo", "artista", "album", "genere", "anno"}(cmbtipo.Items.IndexOf(tipo))), String)
+                stringa = ds.Tables("musica").Rows(i).Item({"titolo", "artista", "album", "genere", "anno"}(cmbtipo.Items.IndexOf(tipo)))
                 stringa = stringa.ToLower
                 cerca = cerca.ToLower
                 If stringa Like cerca Then
@@ -188,7 +187,7 @@ Public Class musica
                     grd.Rows.Item(k).Cells(3).Value = ds.Tables("musica").Rows(i)("genere")
                     grd.Rows.Item(k).Cells(4).Value = ds.Tables("musica").Rows(i)("anno")
                     If ds.Tables("musica").Rows(i)("cover") <> "" Then
-                        pic.Load(CType(ds.Tables("musica").Rows(i)("cover"), String))
+                        pic.Load(ds.Tables("musica").Rows(i)("cover"))
                     Else
                         pic.Image = Nothing
                     End If
@@ -204,7 +203,7 @@ Public Class musica
     End Sub
 
     Private Sub txtcerca_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtcerca.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Dim tipo As String
             tipo = cmbtipo.SelectedItem
             grd.Rows.Clear()
